@@ -25,6 +25,7 @@ Public Class EtoJukkan
                 theToday = New DateTime(Now.Year, Now.Month, Now.Day, theToday.Hour, theToday.Minute, 0)
                 Form1.WriteDate(theToday.Date)
             End If
+            Star.TodayDate = theToday
 
             Dim Aa() As String = Me.GetRawDataDay
             Me.Day10 = Integer.Parse(Aa(0))
