@@ -29,6 +29,7 @@ Partial Class Form3
         '
         'MonthCalendar1
         '
+        Me.MonthCalendar1.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.MonthCalendar1.Location = New System.Drawing.Point(9, 9)
         Me.MonthCalendar1.MaxSelectionCount = 1
         Me.MonthCalendar1.Name = "MonthCalendar1"
@@ -36,7 +37,7 @@ Partial Class Form3
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(9, 180)
+        Me.TextBox3.Location = New System.Drawing.Point(9, 214)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(120, 19)
         Me.TextBox3.TabIndex = 1
@@ -44,7 +45,7 @@ Partial Class Form3
         'Button1
         '
         Me.Button1.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Button1.Location = New System.Drawing.Point(135, 176)
+        Me.Button1.Location = New System.Drawing.Point(135, 210)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(60, 27)
         Me.Button1.TabIndex = 2
@@ -56,7 +57,7 @@ Partial Class Form3
         Me.AcceptButton = Me.Button1
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
-        Me.ClientSize = New System.Drawing.Size(250, 212)
+        Me.ClientSize = New System.Drawing.Size(262, 246)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.TextBox3)
         Me.Controls.Add(Me.MonthCalendar1)
