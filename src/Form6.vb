@@ -191,7 +191,8 @@ Public Class Form6
     End Sub
     Private Sub SaveList()
         If ListEdit Then
-            If UserArray.Length > 0 Then
+            ' An emptied list is written too, so a deleted last entry does not come back.
+            If UserArray IsNot Nothing Then
                 MyDoc = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
                 Dim sw As System.IO.StreamWriter
                 If System.IO.File.Exists(MyDoc + "\_9Star\UserList.txt") = False Then
@@ -211,11 +212,11 @@ Public Class Form6
         End If
     End Sub
     Private Sub DispList(ByVal Position As Integer)
+        ListView1.Items.Clear()
         If UserArray.Length = 0 Then
             Exit Sub
         End If
         Dim cnt0 As Integer = UserArray.Length
-        ListView1.Items.Clear()
         Dim cnt As Integer
         Dim cnt1 As Integer = 0
         For cnt = 0 To cnt0 - 1
