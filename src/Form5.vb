@@ -5,6 +5,7 @@ Public Class Form5
     Private Sub Form5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The panel is hidden while it is resized and moved, and shown again at the end.
         Me.Visible = False
+        Array.ForEach({TextBox1, TextBox2, TextBox3}, Sub(tb) tb.ContextMenu = Nothing)
         SetPanel()
     End Sub
 
