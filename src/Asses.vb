@@ -3,12 +3,10 @@ Public Class Asses
     ' Every array is indexed by board position: 0 中宮, 1 西北, 2 西, 3 東北, 4 南, 5 北, 6 西南, 7 東, 8 東南.
     ' Nothing is kept: each value is worked out again from the inputs when it is read.
 
-    ' 五行 of star 1..9 as 木0 火1 土2 金3 水4, so a difference of 1 or 4 is 相生 and 2 or 3 相克.
-    Private Gogyo As Integer() = New Integer() {0, 4, 2, 0, 0, 2, 3, 3, 2, 1}
     ' 先天対冲 of star 1..9 (5 is read as 7).
     Private Senten As Integer() = New Integer() {0, 9, 6, 4, 3, 7, 2, 8, 7, 1}
     ' Position of each branch 子..亥.
-    Private EtoPos As Integer() = New Integer() {5, 3, 3, 7, 8, 8, 4, 6, 6, 2, 1, 1}
+    Friend Shared ReadOnly EtoPos As Integer() = New Integer() {5, 3, 3, 7, 8, 8, 4, 6, 6, 2, 1, 1}
     ' Position of Comment's 14 labels (1-based 甲 乙 巽 丙 丁 坤 戊 己 乾 庚 辛 艮 壬 癸).
     Private LabelPos As Integer() = New Integer() {0, 7, 7, 8, 4, 4, 6, 0, 0, 1, 2, 2, 3, 5, 5}
     ' Label of each branch 子..亥; corners take their trigram.
@@ -107,9 +105,9 @@ Public Class Asses
         Dim b As Integer() = Board(Range)
         Dim a(8) As Integer
         If StarNum = 0 Then Return a
+        Dim en As Integer() = New Star9().EnemyStar(StarNum)
         For p As Integer = 1 To 8
-            Dim k As Integer = (Gogyo(b(p)) - Gogyo(StarNum) + 5) Mod 5
-            If k = 2 Or k = 3 Then
+            If en(b(p) - 1) = 1 Then
                 a(p) = -1
             ElseIf Good(b(p), StarNum) Then
                 a(p) = 1
@@ -178,10 +176,10 @@ Public Class Asses
     ' 天道: year, the 旺気 of the year branch and its opposite; month, the 大三合 direction.
     Public Function Tendo(ByVal Range As Integer) As Integer()
         If Houikami And Range = 0 Then
-            Dim p As Integer = EtoPos((Kanshi(TodayDate, 0, False) + 4) Mod 12)
+            Dim p As Integer = EtoPos(Sango(Kanshi(TodayDate, 0, False), False))
             Return At(p, 9 - p)
         ElseIf Houikami And Range = 1 Then
-            Return At(EtoPos(MonthTendo()))
+            Return At(EtoPos(Sango(Kanshi(TodayDate, 1, False), True)))
         End If
         Return At()
     End Function
@@ -294,7 +292,7 @@ Public Class Asses
             Dim mb As Integer = Kanshi(TodayDate, 1, False)
             Dim s As Integer() = Shogun(yb)
             Dim k As Integer() = Konjin(ys)
-            g(0) = MonthTendo() + 1
+            g(0) = Sango(mb, True) + 1
             g(1) = Toku(ys) + 1
             g(2) = yb + 1
             g(3) = Roku(ys) + 1
@@ -354,10 +352,9 @@ Public Class Asses
         End Select
     End Function
 
-    ' 相生・比和: star s is lucky to star n; 五黄 and n itself never are.
+    ' 相生・比和: star s is lucky to star n; 五黄, n itself and its 相克 stars never are.
     Private Function Good(ByVal s As Integer, ByVal n As Integer) As Boolean
-        Dim k As Integer = (Gogyo(s) - Gogyo(n) + 5) Mod 5
-        Return n <> 0 And s <> 5 And s <> n And k <> 2 And k <> 3
+        Return n <> 0 AndAlso s <> 5 AndAlso s <> n AndAlso New Star9().EnemyStar(n)(s - 1) = 0
     End Function
 
     ' 1 at p and -1 opposite it; the centre gets no mark.
@@ -382,11 +379,10 @@ Public Class Asses
         Return Houikami And (Range = 0 Or KamiTenkai)
     End Function
 
-    ' The month's 大三合 branch (天道): + 4 (旺気), + 8 (墓気) in 丑辰未戌 months.
-    Private Function MonthTendo() As Integer
-        Dim m As Integer = Kanshi(TodayDate, 1, False)
-        If m Mod 3 = 1 Then Return (m + 8) Mod 12
-        Return (m + 4) Mod 12
+    ' The 大三合 branch (天道) of branch b: + 4 (旺気), + 8 (墓気) for a 丑辰未戌 month. Form1 reads it too.
+    Friend Shared Function Sango(ByVal b As Integer, ByVal Month As Boolean) As Integer
+        If Month And b Mod 3 = 1 Then Return (b + 8) Mod 12
+        Return (b + 4) Mod 12
     End Function
 
     ' 歳刑, 歳破, 歳殺, 黄幡, 豹尾 branches of branch b.

@@ -73,16 +73,13 @@ Public Class Form1
         Com.NoUser = (Star = 0)
         Dim s9 As New Star9
         s9.TodayDate = d
-        ' Branch to board position: 子 N, 丑寅 NE, 卯 E, 辰巳 SE, 午 S, 未申 SW, 酉 W, 戌亥 NW
-        Dim BranchPos As Integer() = New Integer() {5, 3, 3, 7, 8, 8, 4, 6, 6, 2, 1, 1}
         Dim Branch As Integer() = New Integer() {Eto.GetEtoNumYear(), Eto.GetEtoNumMonth(), Eto.GetEtoNumDay(), Eto.GetEtoNumTime()}
         Dim Texts As TextBox() = New TextBox() {TextBox2, TextBox3, TextBox4, TextBox5}
         For r As Integer = 0 To 3
             Boards(r) = s9.Dimension(r)
-            ' 旺気 (branch + 4); in the 丑辰未戌 months the month board takes 墓気 (+ 8)
-            Dim b As Integer = (Branch(r) + 4) Mod 12
-            If r = 1 And Branch(1) Mod 3 = 1 Then b = (Branch(1) + 8) Mod 12
-            Dai3Go(r) = BranchPos(b)
+            ' 旺気; in the 丑辰未戌 months the month board takes 墓気
+            Dim b As Integer = Asses.Sango(Branch(r), r = 1)
+            Dai3Go(r) = Asses.EtoPos(b)
             Dai3Go(r + 4) = (b + 8) Mod 12
         Next
         For r As Integer = 0 To 3
