@@ -1,6 +1,8 @@
 Public Class Calendar
 
 	Dim calDate As Date
+	' Takes the place of a year of 2100 or later, so the system clock is not set.
+	Dim Today As Date
 	Dim Cal As New Form3
 
 	Property Year() As Date

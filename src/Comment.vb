@@ -207,7 +207,8 @@ Public Class Comment
 		"　幸運期にある。良くも悪しくも日頃の努力の成果が出るとき。全てが都合よく運び良い結果が得られる。整理の付かなかった問題も解決の糸口が見えてくる。好調に気を良くして軽々しい行動に走ったり、慾深くならないように注意すること。友人、異性らとの催事があれば、人脈を広げたり、出会いを得る絶好のチャンスになる。"}
 
 	''' <summary>
-	''' Indexed by the star met (同会) minus 1.
+	''' Indexed by the position of the star met (同会) on the fixed board (後天定位盤), as
+	''' GetYearCom numbers board positions; 五黄土星 at 0 has no lucky list.
 	''' </summary>
 	Public MonthComments2Good As String() = New String() _
 		{"　頭脳の鈍り、感の鈍り、自滅的行動、消極的態度、諸事無気力、異性の裏切り、失恋、信用失墜、散財、古い問題の再燃、変態的行動、原因不明の病、食中毒、陰部の病気、流産、などに注意。", _
@@ -221,7 +222,8 @@ Public Class Comment
 		"　全てが順調に整う、社会的立場向上、信用を獲得、遠方取引の成功、交友関係拡大、人気向上、良縁を得る、外国語や外国人相手の仕事で成功、などに期待。"}
 
 	''' <summary>
-	''' Indexed by the star met (同会) minus 1.
+	''' Indexed by the position of the star met (同会) on the fixed board (後天定位盤), as
+	''' GetYearCom numbers board positions; 五黄土星 at 0 has no lucky list.
 	''' </summary>
 	Public MonthComments2Bad As String() = New String() _
 		{"　頭脳の鈍り、感の鈍り、自滅的行動、消極的態度、諸事無気力、異性の裏切り、失恋、信用失墜、散財、古い問題の再燃、変態的行動、原因不明の病、食中毒、陰部の病気、流産、などに注意。", _
@@ -2433,20 +2435,20 @@ Public Class Comment
 					End If
 
 					' KK is the star met (同会) on this board, 1 to 9, so both lists are indexed by
-					' KK - 1.
+					' its position on the fixed board (後天定位盤), (KK + 4) Mod 9.
 					If VarYM(Position) < 3 Then
 						Dim KK As Integer = Assesment.DoKai(Range)
-						YearCom &= MonthComments2Good(KK - 1) & vbCrLf
+						YearCom &= MonthComments2Good((KK + 4) Mod 9) & vbCrLf
 					Else
 						Dim KK As Integer = Assesment.DoKai(Range)
-						YearCom &= Me.MonthComments2Bad(KK - 1) & vbCrLf
+						YearCom &= Me.MonthComments2Bad((KK + 4) Mod 9) & vbCrLf
 					End If
 					If Range = 2 Then YearCom = YearCom.Replace("数ヶ月の努力の総決算", "最近の努力の決算")
 
-					DirectionInfo = " ■□■ 月間方位の吉凶方位 ■□■ この方位を用いると・・・"
+					DirectionInfo = " ■□■ " & RangeStr(Range) & "間方位の吉凶方位 ■□■ この方位を用いると・・・"
 				End If
 			Else
-				DirectionInfo = " ■□■ 日間方位の吉凶方位 ■□■ この方位を用いると・・・"
+				DirectionInfo = " ■□■ " & New String() {"年", "月", "日", "時"}(Range) & "間方位の吉凶方位 ■□■ この方位を用いると・・・"
 			End If
 
 			'' 九星

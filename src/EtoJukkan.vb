@@ -264,6 +264,8 @@ Public Class EtoJukkan
         m = y * 12 + Integer.Parse(CStr(theToday.Month))
         If Star.CheckSetsu(theToday) Then m -= 1
         Jukkan = m Mod 10
+        ' Before 1864 the count is negative, and Mod keeps its sign.
+        If Jukkan < 0 Then Jukkan += 10
         Eto = y Mod 12
         erad(0) = Jukkan.ToString
         erad(1) = Me.GetJukkanChar(Jukkan)
@@ -286,8 +288,11 @@ Public Class EtoJukkan
         ' Dates before Risshun still belong to the previous year.
         If Me.Star.CheckRisshun(theToday) Then y -= 1
         Jukkan = y Mod 10
+        ' Before 1864 y is negative, and Mod keeps its sign.
+        If Jukkan < 0 Then Jukkan += 10
 
         Eto = y Mod 12
+        If Eto < 0 Then Eto += 12
 
         erad(0) = Jukkan.ToString
         erad(1) = Me.GetJukkanChar(Jukkan)

@@ -34,8 +34,9 @@ Public Class Form6
         End With
         ' New entries default to "M".
         Button8.Text = "M"
-        ' The caller passes the row to preselect through Tag, with -1 meaning none. Tag is then
-        ' cleared, so an empty Tag at closing means nothing was picked.
+        ' The caller passes the row to preselect through Tag, with -1, or a row the list no longer
+        ' holds, meaning none. Tag is then cleared, so an empty Tag at closing means nothing was
+        ' picked.
         Line = Integer.Parse(CType(Tag, String))
         Tag = ""
         MyDoc = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
@@ -84,7 +85,7 @@ Public Class Form6
             ctl.Font = New System.Drawing.Font(FontSet.Name, Size, FontStyle.Regular)
         Next
         Button4.Font = New System.Drawing.Font(FontSet.Name, Size, FontStyle.Bold)
-        If Line > -1 Then
+        If Line > -1 And Line < ListView1.Items.Count Then
             If Line + 4 > ListView1.Items.Count - 1 Then
                 ListView1.EnsureVisible(ListView1.Items.Count - 1)
             Else
@@ -213,6 +214,9 @@ Public Class Form6
     End Sub
     Private Sub DispList(ByVal Position As Integer)
         ListView1.Items.Clear()
+        ' Entries with empty names leave the array too, as they leave the file, so a row index
+        ' stays an index into UserArray and into the saved list.
+        UserArray = Array.FindAll(UserArray, Function(u As Matrix) u.Name <> "")
         If UserArray.Length = 0 Then
             Exit Sub
         End If

@@ -71,6 +71,11 @@ Public Class JobTests
         f.TextBox1.Text = "2150/03/01"
         f.Recalc()
         Assert.Equal(New Date(Now.Year, 12, 25).ToString("yyyy/MM/dd"), f.TextBox1.Text)
+        ' Calendar takes no year from 2100 on and leaves the clock alone
+        Dim cal As New Calendar
+        cal.Year = #6/15/2024#
+        cal.Year = #1/1/2150#
+        Assert.Equal(#6/15/2024#, cal.Year)
     End Sub
 
     <Fact>
@@ -119,6 +124,27 @@ Public Class JobTests
         Assert.Empty(IO.File.ReadAllLines(list))
         f.Button6.PerformClick()
         Assert.Equal("none,none,0", f.Tag)
+        ' Opened on the row handed back, which the emptied file no longer holds
+        Dim failed As Exception = Nothing
+        Dim h As New Threading.ThreadExceptionEventHandler(Sub(s, ev) failed = ev.Exception)
+        AddHandler Application.ThreadException, h
+        f = New Form6
+        f.Tag = "0"
+        f.Show()
+        RemoveHandler Application.ThreadException, h
+        Assert.Null(failed)
+        ' After a 削除 an entry with no name is gone from the rows and the array alike, so each row
+        ' still picks its own entry
+        For Each n As String In New String() {"太郎", "", "花子"}
+            f.TextBox1.Text = n
+            f.TextBox2.Text = "1984/08/20"
+            f.Button1.PerformClick()
+        Next
+        f.ListView1.Items(0).Selected = True
+        f.Button3.PerformClick()
+        f.ListView1.Items(f.ListView1.Items.Count - 1).Selected = True
+        f.Button4.PerformClick()
+        Assert.Equal("花子,1984/08/20,0,M", f.Tag)
     End Sub
 
     <Fact>
@@ -159,6 +185,8 @@ Public Class JobTests
         Assert.Contains("×十二支本命殺/卯", f.TextBox2.Text)
         Assert.Contains("【西南】" & vbCrLf & "×本命殺", f.TextBox3.Text)
         Assert.Matches("【西北】[^【]*×月命殺：", f.TextBox3.Text)
+        ' The 同会 list follows the star met: 九紫 on the month board
+        Assert.Contains("　先見の明、目先が利く、", f.TextBox3.Text)
     End Sub
 
     <Fact>
