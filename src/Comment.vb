@@ -2448,7 +2448,7 @@ Public Class Comment
 					DirectionInfo = " ■□■ " & RangeStr(Range) & "間方位の吉凶方位 ■□■ この方位を用いると・・・"
 				End If
 			Else
-				DirectionInfo = " ■□■ " & New String() {"年", "月", "日", "時"}(Range) & "間方位の吉凶方位 ■□■ この方位を用いると・・・"
+				DirectionInfo = " ■□■ " & If(Range = 0, "年", RangeStr(Range)) & "間方位の吉凶方位 ■□■ この方位を用いると・・・"
 			End If
 
 			'' 九星
