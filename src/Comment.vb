@@ -2273,8 +2273,6 @@ Public Class Comment
 		Dim nineStar As New Star9
 		Dim EtoJukkan As New EtoJukkan
 		EtoJukkan.TodayDate = BirthDate
-		Dim jukkanNum As Integer = EtoJukkan.GetJukkanNumYear()
-		Dim etoNum As Integer = EtoJukkan.GetEtoNumYear()
 
 		Dim Str As String = "あなたは " & EtoJukkan.GetJukkanYear() & EtoJukkan.GetEtoYear() & " の生まれの " & _
 			nineStar.Get9Star(starNum) & " で、蔵気/傾斜宮は " & Form1.TextBox55.Text & "です。"
@@ -2348,7 +2346,6 @@ Public Class Comment
 		' Maps loop counter to board position; index 0 is never used by the loop.
 		Dim Pos() As Integer = New Integer() {0, 7, 8, 4, 6, 2, 1, 5, 3}
 		Dim DirGodInfo As Boolean = Form1.CheckBox16.Checked
-		Dim TenJyu As Boolean = Form1.CheckBox18.Checked
 		Dim TaichuEnable As Boolean = Form1.CheckBox15.Checked
 		Dim Dokai As Boolean = Form1.CheckBox14.Checked
 		Dim Rinjyu As Boolean = Form1.CheckBox23.Checked
@@ -2498,11 +2495,8 @@ Public Class Comment
 				Dim Killer As Boolean = False
 				Dim Kills As Integer = 0
 				Dim Kill As String = ""
-				Dim SadaS As Integer() = Assesment.Junishi(0)
 
 				Dim Dyo As Integer() = Assesment.Doyo_Satsu
-				Dim CenterKishi(3) As Integer
-				CenterKishi = Star.Dimension(3)
 				' 同会
 				YearCom &= vbCrLf & "　同会する" & Me.DokaiStar(DokaiNum - 1) & vbCrLf
 				' On month, day and hour boards the flags at the birth star's position choose the
@@ -2639,7 +2633,6 @@ Public Class Comment
 			YearCom &= vbCrLf & vbCrLf & DirectionInfo
 		End If
 
-		Dim VarY As Integer() = Assesment.Conflicts(Range)
 		For i = 1 To 8
 			DirectionInfo = ""
 			Dim Counts As Boolean = False

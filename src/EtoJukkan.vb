@@ -149,7 +149,6 @@ Public Class EtoJukkan
         Dim Hour As Integer
         Dim RawDataTime() As String = {"", "", "", "", "", ""}
 
-        Dim CurrentString As String = Form1.TextBox37.Text
         RawDataTime = Me.GetRawDataDay
 
         ' These cached values index the two lookup tables below, so refresh them from the current
@@ -212,7 +211,7 @@ Public Class EtoJukkan
         Return RawDataTime
     End Function
     Private Function GetRawDataDay() As String()
-        Dim y, m, d, Mjd, Calc60, Calc12, Calc10 As Integer
+        Dim y, m, d, Mjd, Calc12, Calc10 As Integer
         Dim RawDataDay() As String = {"", "", "", "", ""}
 
         ' January and February count as months 13 and 14 of the previous year so that the month
@@ -228,7 +227,6 @@ Public Class EtoJukkan
         ' Modified Julian Day. Example: 2000-01-01 gives 730134 + 4 - 19 + 336 + 1 - 678912 =
         ' 51544.
         Mjd = Int(365.25 * y) + Int(y / 400) - Int(y / 100) + Int(30.59 * (m - 2)) + d - 678912
-        Calc60 = Mjd + 2400001
 
         RawDataDay(4) = Mjd.ToString
 
@@ -257,11 +255,11 @@ Public Class EtoJukkan
 
         ' Year 1864 gives index 0 for both stem and branch. Example: 2024 gives 160, so 甲 and 160
         ' mod 12 = 4 辰.
-        y = Integer.Parse(CStr(theToday.Year)) - 1864
+        y = theToday.Year - 1864
 
         ' A running month count since 1864, stepped back one before the month's solar term.
         ' Example: 2024-03 after the term gives 1923, stem 3.
-        m = y * 12 + Integer.Parse(CStr(theToday.Month))
+        m = y * 12 + theToday.Month
         If Star.CheckSetsu(theToday) Then m -= 1
         Jukkan = m Mod 10
         ' Before 1864 the count is negative, and Mod keeps its sign.
@@ -270,7 +268,7 @@ Public Class EtoJukkan
         erad(0) = Jukkan.ToString
         erad(1) = Me.GetJukkanChar(Jukkan)
         ' The branch is month - 12, wrapped; March gives 3, and January before the term gives 0.
-        Eto = Integer.Parse(CStr(theToday.Month)) - 12
+        Eto = theToday.Month - 12
         If Me.Star.CheckSetsu(theToday) Then Eto -= 1
         If Eto < 0 Then Eto += 12
         erad(2) = Eto.ToString
@@ -283,7 +281,7 @@ Public Class EtoJukkan
         Dim y, Jukkan, Eto As Integer
         Dim erad(4) As String
 
-        y = Integer.Parse(CStr(theToday.Year)) - 1864
+        y = theToday.Year - 1864
 
         ' Dates before Risshun still belong to the previous year.
         If Me.Star.CheckRisshun(theToday) Then y -= 1

@@ -25,8 +25,6 @@ Public Class Form5
         ' 2014/09/29
         Dim Font1stW As Decimal = My.Settings.FontW
         Dim Font1stH As Decimal = My.Settings.FontH
-        Dim Font1stP As Decimal = My.Settings.FontP
-        Dim Font1stPH As Decimal = My.Settings.FontPH
         If nx > 24 Then
             ax = 5
             ay = 10
@@ -182,8 +180,7 @@ Public Class Form5
         ' stops its copy.
         ctrl = Me.ContextMenuStrip1.SourceControl
         If ctrl IsNot Nothing Then
-            Dim selectedButtonText As String = ctrl.Name
-            Select Case selectedButtonText
+            Select Case ctrl.Name
                 Case "TextBox1"
                     My.Computer.Clipboard.SetText(TextBox1.Text)
                 Case "TextBox2"
