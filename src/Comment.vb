@@ -2356,7 +2356,7 @@ Public Class Comment
 		Dim VarYM As Integer()
 		Dim VarYMDT As Integer()
 		Dim VarSY As Integer()
-		Dim VariableZoki As Integer()
+		Dim Marks As Integer()
 
 		'' 二十四節季
 		Dim Sun As New Sekki24
@@ -2649,20 +2649,20 @@ Public Class Comment
 				End If
 
 				' 1 marks 五黄殺 and -1 marks 暗剣殺 at that position.
-				VariableZoki = Assesment.YellowKill(Range)
-				If VariableZoki(Position) = 1 Then
+				Marks = Assesment.YellowKill(Range)
+				If Marks(Position) = 1 Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "五黄殺：自責的な災いが起きる最凶の方位。移転や増改築に用いてはいけない。"
 					Counts = True
-				ElseIf VariableZoki(Position) = -1 Then
+				ElseIf Marks(Position) = -1 Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "暗剣殺：他動的な災いを蒙る最凶の方位。移転や増改築に用いてはいけない。"
 					Counts = True
 				End If
 
 				' 1 marks the 破 position on this board.
-				VariableZoki = Assesment.Opposite(Range)
-				If VariableZoki(Position) = 1 Then
+				Marks = Assesment.Opposite(Range)
+				If Marks(Position) = 1 Then
 					EtoJukkan.TodayDate = Today
 					OpossiteJushi = "/"
 					Dim JushiPosition As Integer
@@ -2686,8 +2686,8 @@ Public Class Comment
 					Counts = True
 				End If
 
-				VariableZoki = Assesment.Doyo_Satsu
-				If Range = 1 And VariableZoki(1) = Position Then
+				Marks = Assesment.Doyo_Satsu
+				If Range = 1 And Marks(1) = Position Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "土用殺：移転や増改築は禁忌。金銭、事故、病気、争い事など思わぬ災難に見舞われる。"
 					Counts = True
@@ -2696,7 +2696,7 @@ Public Class Comment
 				' Values 4 and 5 are always shown as 四六中宮水火殺, whatever the 定位対冲 option. Other
 				' positive values appear only with 定位対冲 enabled and select a TaichuCom text, so
 				' they must stay within 1 to 8. -1 is 一九同会水火殺.
-				VariableZoki = Assesment.SixWhiteCenter(Range)
+				Marks = Assesment.SixWhiteCenter(Range)
 				Dim TaichuCom As String() = New String() {"", _
 					"失望したり失敗したりする恐れあり。", _
 					"不注意になったり散財する恐れあり。", _
@@ -2706,18 +2706,18 @@ Public Class Comment
 					"散財したり失業したりする恐れあり。", _
 					"舌禍を招いたり横槍が入る恐れあり。", _
 					"病気になったり損失を蒙る恐れあり。"}
-				If VariableZoki(Position) >= 1 Then
-					If VariableZoki(Position) = 4 Or VariableZoki(Position) = 5 Then
+				If Marks(Position) >= 1 Then
+					If Marks(Position) = 4 Or Marks(Position) = 5 Then
 						DirectionInfo &= AddLine(Counts, Direction, "×")
 						DirectionInfo &= "四六中宮の水火殺：頭手足の大ケガ、心臓疾患、水難、火難、色難の恐れあり。"
 						Counts = True
 					ElseIf TaichuEnable Then
 						DirectionInfo &= AddLine(Counts, Direction, "×")
 						DirectionInfo &= "定位対冲：対立と敵意が生まれ、"
-						DirectionInfo &= TaichuCom(VariableZoki(Position))
+						DirectionInfo &= TaichuCom(Marks(Position))
 						Counts = True
 					End If
-				ElseIf VariableZoki(Position) = -1 Then
+				ElseIf Marks(Position) = -1 Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "一九同会の水火殺：、頭手足の大ケガ、心臓疾患、水難、火難、色難の恐れあり。"
 					Counts = True
@@ -2725,31 +2725,31 @@ Public Class Comment
 
 				' 1 marks 本命殺 and -1 marks 本命的殺; SelfTagKiller below uses the same values for 月命殺
 				' and 月命的殺.
-				VariableZoki = Assesment.SelfKiller(Range)
-				If VariableZoki(Position) = 1 Then
+				Marks = Assesment.SelfKiller(Range)
+				If Marks(Position) = 1 Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "本命殺：原因不明の病気に苦しむ方位。移転や増改築に用いてはいけない。"
 					Counts = True
-				ElseIf VariableZoki(Position) = -1 Then
+				ElseIf Marks(Position) = -1 Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "本命的殺：人間関係が崩れたり、自信過剰に陥ったり、計画が頓挫する恐れあり。"
 					Counts = True
 				End If
 
-				VariableZoki = Assesment.SelfTagKiller(Range)
-				If VariableZoki(Position) = 1 Then
+				Marks = Assesment.SelfTagKiller(Range)
+				If Marks(Position) = 1 Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "月命殺：原因不明の病気に苦しむ方位。移転や増改築に用いてはいけない。"
 					Counts = True
-				ElseIf VariableZoki(Position) = -1 Then
+				ElseIf Marks(Position) = -1 Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "月命的殺：人間関係が崩れたり、自信過剰に陥ったり、計画が頓挫する恐れあり。"
 					Counts = True
 				End If
 
 				' 小児殺 is written only for the month board.
-				VariableZoki = Assesment.Child(Range)
-				If VariableZoki(Position) = 1 Then
+				Marks = Assesment.Child(Range)
+				If Marks(Position) = 1 Then
 					If Range = 1 Then
 						DirectionInfo &= AddLine(Counts, Direction, "×")
 						DirectionInfo &= "小児殺：数え１２歳以下の子供だけに作用する凶方位。怪我、病気の恐れあり。"
@@ -2759,8 +2759,8 @@ Public Class Comment
 
 				' -1 marks a 相克 star. It is shown only when the 相克 option reached Asses through
 				' setCondition.
-				VariableZoki = Assesment.Lucky(Range)
-				If VariableZoki(Position) = -1 And Assesment.Enemy Then
+				Marks = Assesment.Lucky(Range)
+				If Marks(Position) = -1 And Assesment.Enemy Then
 					DirectionInfo &= AddLine(Counts, Direction, "×")
 					DirectionInfo &= "相剋星：この方位を用いると体調を崩したり、家庭不和になる恐れあり。"
 					Counts = True
@@ -2775,7 +2775,7 @@ Public Class Comment
 				If Not NoneUser Then
 					If Junishi12 Then
 						'定位対冲
-						VariableZoki = Assesment.Junishi(Range)
+						Marks = Assesment.Junishi(Range)
 						Dim JushiP As Integer
 						' JushiP is 18 for year, 19 for month and 20 for day and hour; the 本命殺
 						' slot is JushiP + 3. Passing Range 3 to Dir12 makes it map by position,
@@ -2791,7 +2791,7 @@ Public Class Comment
 						End Select
 
 						' A negative Junishi value marks 対冲; a positive one marks 本命殺.
-						If VariableZoki(Position) < 0 Then
+						If Marks(Position) < 0 Then
 							DirGod = True
 							If Counts Then
 								DirectionInfo &= vbCrLf
@@ -2802,7 +2802,7 @@ Public Class Comment
 						End If
 
 						'本命殺
-						If VariableZoki(Position) > 0 Then
+						If Marks(Position) > 0 Then
 							DirGod = True
 							If Counts Then
 								DirectionInfo &= vbCrLf
@@ -2820,8 +2820,8 @@ Public Class Comment
 				' check and before the lucky block, which is skipped once Counts is set.
 				If Rinjyu AndAlso Range < 2 Then
 					'輪重凶方
-					VariableZoki = Assesment.RinjuKippou
-					If Counts = True AndAlso VariableZoki(Position) = 1 Then
+					Marks = Assesment.RinjuKippou
+					If Counts = True AndAlso Marks(Position) = 1 Then
 						DirectionInfo &= AddLine(Counts, Direction, "★")
 						DirectionInfo &= "輪重凶方：凶作用が60倍になる方位。"
 						Counts = True
@@ -2833,8 +2833,8 @@ Public Class Comment
 				If Counts = False Then
 					If Rinjyu AndAlso Range < 2 Then
 						'輪重吉
-						VariableZoki = Assesment.RinjuKippou
-						If VariableZoki(Position) = 1 Then
+						Marks = Assesment.RinjuKippou
+						If Marks(Position) = 1 Then
 							DirectionInfo &= AddLine(Counts, Direction, "☆")
 							DirectionInfo &= "輪重吉方：吉作用が60倍になる方位。"
 							Counts = True
@@ -2842,14 +2842,14 @@ Public Class Comment
 					End If
 
 					' 同会吉方
-					VariableZoki = Assesment.DokaiKichihou
+					Marks = Assesment.DokaiKichihou
 					If Dokai = True Then
 						' In VB, And binds tighter than Or, so each line is one board test. Bit 1
 						' is the year board, bit 2 the month and bit 4 the day; the hour board
 						' never qualifies.
-						If Range = 0 And (VariableZoki(Position) And 1) = 1 Or _
-							Range = 1 And (VariableZoki(Position) And 2) = 2 Or _
-							Range = 2 And (VariableZoki(Position) And 4) = 4 Then
+						If Range = 0 And (Marks(Position) And 1) = 1 Or _
+							Range = 1 And (Marks(Position) And 2) = 2 Or _
+							Range = 2 And (Marks(Position) And 4) = 4 Then
 							DirectionInfo &= AddLine(Counts, Direction, "◇")
 							DirectionInfo &= "同会吉方：12倍の吉作用が望める。"
 							Counts = True
@@ -2865,8 +2865,8 @@ Public Class Comment
 						Counts = True
 					End If
 
-					VariableZoki = Assesment.Conflicts(Range)
-					Select Case VariableZoki(Position)
+					Marks = Assesment.Conflicts(Range)
+					Select Case Marks(Position)
 						Case 4
 							DirectionInfo &= AddLine(Counts, Direction, "◎")
 							DirectionInfo &= "最大吉方位：" & MonthCommentLucky(i)
@@ -2915,8 +2915,8 @@ Public Class Comment
 					End If
 
 					'天道（てんどう）　年月盤共通
-					VariableZoki = Assesment.Tendo(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.Tendo(Range)
+					If Marks(Position) > 0 Then
 						DirGod = True
 						If Range = 0 Then
 							' On the year board 天道 sits on two opposite directions, so both stems,
@@ -2936,8 +2936,8 @@ Public Class Comment
 					End If
 
 					'太歳神（たいさいじん）　年月共通
-					VariableZoki = Assesment.DaiSai(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.DaiSai(Range)
+					If Marks(Position) > 0 Then
 						DirGod = True
 						Select Case Range
 							Case 0
@@ -2956,8 +2956,8 @@ Public Class Comment
 					End If
 
 					'歳徳神（としとくじん）　年月日共通
-					VariableZoki = Assesment.SaiToku(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.SaiToku(Range)
+					If Marks(Position) > 0 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir10(Range, VarYMDT, 1, Position)
@@ -2969,8 +2969,8 @@ Public Class Comment
 					End If
 
 					'歳禄神（さいろくじん）　年月共通
-					VariableZoki = Assesment.SaiRoku(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.SaiRoku(Range)
+					If Marks(Position) > 0 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir12(Range, VarYMDT, 3, Position)
@@ -2982,8 +2982,8 @@ Public Class Comment
 					End If
 
 					'天徳神（てんとくじん）　年月共通
-					VariableZoki = Assesment.TenToku(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.TenToku(Range)
+					If Marks(Position) > 0 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir14(Range, VarYMDT, 4, Position)
@@ -2995,8 +2995,8 @@ Public Class Comment
 					End If
 
 					'月徳神（げっとくじん）　年月共通
-					VariableZoki = Assesment.GetsuToku(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.GetsuToku(Range)
+					If Marks(Position) > 0 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir14(Range, VarYMDT, 12, Position)
@@ -3008,8 +3008,8 @@ Public Class Comment
 					End If
 
 					'金神・こんじん（ごんぢん）　年月共通
-					VariableZoki = Assesment.MetalGod(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.MetalGod(Range)
+					If Marks(Position) > 0 Then
 						If Range = 0 Then
 							DirGod = True
 							EtoS = "/"
@@ -3025,8 +3025,8 @@ Public Class Comment
 								Next m
 							Else
 								For m = 1 To 8
-									If VariableZoki(m) > 0 Then
-										EtoS &= Mid(Dir12(Range, VariableZoki, m, m), 2, 1)
+									If Marks(m) > 0 Then
+										EtoS &= Mid(Dir12(Range, Marks, m, m), 2, 1)
 									End If
 								Next m
 							End If
@@ -3071,8 +3071,8 @@ Public Class Comment
 
 					'以下八将神（神様のなかでの宰相ですね）
 					'大将軍（だいしょうぐん）　年月日共通（東西南北の方位）
-					VariableZoki = Assesment.Daishogun(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.Daishogun(Range)
+					If Marks(Position) > 0 Then
 						DirGod = True
 						Dim St As String() = New String() {"南", "北", "西", "東"}
 						If Range = 0 Then
@@ -3088,8 +3088,8 @@ Public Class Comment
 							"土を動かす、伐木、嫁取り、造作、改築、修理、移転は凶、旅行は大凶。"
 					End If
 					'大陰神（だいおんじん）　年月日共通（相いれない存在二つ）
-					VariableZoki = Assesment.DaiShin(Range)
-					If VariableZoki(Position) > 0 Then
+					Marks = Assesment.DaiShin(Range)
+					If Marks(Position) > 0 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir12(Range, VarYMDT, 5, Position)
@@ -3103,9 +3103,9 @@ Public Class Comment
 
 					' Generals bits: 16 歳刑神, 8 歳破神, 4 歳殺神, 2 黄幡神, 1 豹尾神. One position can carry
 					' several.
-					VariableZoki = Assesment.Generals(Range)
+					Marks = Assesment.Generals(Range)
 					' 歳刑神（さいぎょうしん）　年月日共通
-					If (VariableZoki(Position) And 16) = 16 Then
+					If (Marks(Position) And 16) = 16 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir12(Range, VarYMDT, 6, Position)
@@ -3117,7 +3117,7 @@ Public Class Comment
 						"業は吉。"
 					End If
 					' 歳破神（さいはしん） 年月日共通　方位神では歳支の丁度反対の方位しめす
-					If (VariableZoki(Position) And 8) = 8 Then
+					If (Marks(Position) And 8) = 8 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir12(Range, VarYMDT, 7, Position)
@@ -3129,7 +3129,7 @@ Public Class Comment
 						"のは凶。"
 					End If
 					' 歳殺神　年月日共通
-					If (VariableZoki(Position) And 4) = 4 Then
+					If (Marks(Position) And 4) = 4 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir12(Range, VarYMDT, 8, Position)
@@ -3141,7 +3141,7 @@ Public Class Comment
 						"婚礼は大凶。"
 					End If
 					' 黄幡神　年月日共通
-					If (VariableZoki(Position) And 2) = 2 Then
+					If (Marks(Position) And 2) = 2 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir12(Range, VarYMDT, 9, Position)
@@ -3153,7 +3153,7 @@ Public Class Comment
 						"のは吉。"
 					End If
 					'	豹尾神　年月日共通
-					If (VariableZoki(Position) And 1) = 1 Then
+					If (Marks(Position) And 1) = 1 Then
 						DirGod = True
 						If Range = 0 Then
 							EtoS = Dir12(Range, VarYMDT, 10, Position)
