@@ -1,6 +1,6 @@
-' One test per job of GAPS.md, driven through Form1, Form3, Form5, Form6 and the classes as the
+' One test per task, driven through Form1, Form3, Form5, Form6 and the classes as the
 ' program joins them. The date is 2024-06-15 10:30: 甲辰年 庚午月 庚戌日 辛巳時, centres 三碧 一白 五黄 九紫.
-Public Class JobTests
+Public Class ProgramTests
 
     ' HOME of the test host (test.runsettings); Form6 keeps $HOME/_9Star/UserList.txt
     Private Const Home As String = "/tmp/9StarPrediction.Tests.home"
@@ -22,7 +22,7 @@ Public Class JobTests
     End Function
 
     <Fact>
-    Public Sub Job1_BoardsEtoAndTextsOfTheDate()
+    Public Sub BoardsEtoAndTextsOfTheDate()
         Dim f As Form1 = Main("なし,-,0")
         Assert.Equal("干支：甲辰年　庚午月　庚戌日　辛巳時", f.Label2.Text)
         Dim s9 As New Star9
@@ -48,7 +48,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job2_CalendarDateAndAYearFrom2100()
+    Public Sub CalendarDateAndAYearFrom2100()
         Dim f As Form1 = Main("なし,-,0")
         f.TabControl1.SelectedIndex = 1
         Assert.EndsWith("一白水星", f.Button7.Text)
@@ -79,7 +79,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job3_UserList()
+    Public Sub UserList()
         Assert.Equal(Home, Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
         If IO.Directory.Exists(Home & "/_9Star") Then IO.Directory.Delete(Home & "/_9Star", True)
         Dim list As String = Home & "/_9Star/UserList.txt"
@@ -148,7 +148,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job4_PickedPerson()
+    Public Sub PickedPerson()
         ' 1984 甲子 七赤, 申月 二黒: 七赤 is north on the 二黒 month board (坎宮), and the year board
         ' has 二黒 south, opposite (蔵気)
         Dim f As Form1 = Main("太郎,1984/08/20,0,M")
@@ -168,7 +168,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job5_FortuneTextsWithAndWithoutAPerson()
+    Public Sub FortuneTextsWithAndWithoutAPerson()
         Dim f As Form1 = Main("なし,-,0")
         Assert.Contains("を読めません", f.Label3.Text)
         For Each t As TextBox In Texts(f)
@@ -190,7 +190,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job6_OptionsChangeTheTexts()
+    Public Sub OptionsChangeTheTexts()
         ' 歳徳神 甲, 歳破 戌; 庚戌日: 日破 辰
         Dim f As Form1 = Main("なし,-,0")
         Assert.Contains("＝歳徳神/甲", f.TextBox2.Text)
@@ -211,7 +211,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job7_DirectionPanel()
+    Public Sub DirectionPanel()
         Dim f As Form1 = Main("なし,-,0")
         Dim p As Form5 = _9StarPrediction.My.MyProject.Forms.Form5
         _9StarPrediction.My.Settings.FontW = 12
@@ -249,7 +249,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job8_GlossaryJoinsEveryEntry()
+    Public Sub GlossaryJoinsEveryEntry()
         Dim f As Form1 = _9StarPrediction.My.MyProject.Forms.Form1
         f.Show()
         Dim t As String = New Comment().OnePoint()
@@ -263,7 +263,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job9_GetWordPass()
+    Public Sub GetWordPass()
         ' "1" and nineteen "0": digit ii is the sum of characters 6jj + ii (mod 20), jj 0 to 4, plus
         ' 0 8 3 1 1 9, mod 9. The "1" (49) falls in rows 0 and 2: 241 ≡ 7 there, 240 ≡ 6 elsewhere.
         Dim cases As String() = {"AAAA", "too Short ID", "AAAAA", "104221", "1" & New String("0"c, 19), "751776", _
