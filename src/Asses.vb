@@ -3,8 +3,8 @@ Public Class Asses
     ' Every array is indexed by board position: 0 中宮, 1 西北, 2 西, 3 東北, 4 南, 5 北, 6 西南, 7 東, 8 東南.
     ' Nothing is kept: each value is worked out again from the inputs when it is read.
 
-    ' 先天対冲 of star 1..9 (5 is read as 7).
-    Private Senten As Integer() = New Integer() {0, 9, 6, 4, 3, 7, 2, 8, 7, 1}
+    ' 先天対冲 of star 1..9 (5 is read as 7). Form1 reads it too.
+    Friend Shared ReadOnly Senten As Integer() = New Integer() {0, 9, 6, 4, 3, 7, 2, 8, 7, 1}
     ' Position of each branch 子..亥.
     Friend Shared ReadOnly EtoPos As Integer() = New Integer() {5, 3, 3, 7, 8, 8, 4, 6, 6, 2, 1, 1}
     ' Position of Comment's 14 labels (1-based 甲 乙 巽 丙 丁 坤 戊 己 乾 庚 辛 艮 壬 癸).

@@ -136,7 +136,7 @@ Public Class Form1
         Else
             ' 中宮傾斜: the 先天対冲 palace; 五黄 by sex
             Zoki(0) = New Integer() {9, 8, 4, 3, 9, 2, 8, 7, 1}(Star - 1)
-            Zoki(1) = 10 + New Integer() {9, 6, 4, 3, 7, 2, 8, 7, 1}(Star - 1)
+            Zoki(1) = 10 + Asses.Senten(Star)
             If Star = 5 And s.Length > 3 AndAlso s(3) = "F" Then Zoki(1) = 16
         End If
         TextBox55.Text = s9.Get9Star(Zoki(0)).Substring(0, 2) & "/" & palace
